@@ -1,9 +1,11 @@
 Imports System.IO
+Imports System.Threading
 Imports Xunit
 
 ''' <summary>
 ''' The built channel.exe run as a user starts it, with HOME set to a new empty folder so that the
-''' default settings apply, against a listener on the default server 127.0.0.1:8765.
+''' default settings apply, against a listener on the default server 127.0.0.1:8765. The window is driven with xdotool and
+''' closed with wmctrl, under the tests' display and window manager.
 ''' </summary>
 Public Class ProgramTests
 
@@ -27,6 +29,28 @@ Public Class ProgramTests
         End Using
     End Sub
 
+    Private Shared Function OpenWindow(home As String) As Process
+        Dim program = Run(home)
+        Tool("xdotool", "search --sync --onlyvisible --name ""LIRC Channel Changer"" windowactivate --sync")
+        Thread.Sleep(1000)
+        Return program
+    End Function
+
+    ' Closes the window and answers the "Save Before Closing" box with the given keys.
+    Private Shared Sub CloseAndAnswer(keys As String)
+        Tool("wmctrl", "-c ""LIRC Channel Changer""")
+        Thread.Sleep(2000)
+        Tool("xdotool", "key " & keys)
+    End Sub
+
+    Private Shared Sub WaitForLines(server As Listener, count As Integer)
+        Dim waited = 0
+        Do While server.Lines.Count < count AndAlso waited < 20000
+            Thread.Sleep(100)
+            waited += 100
+        Loop
+    End Sub
+
     <Fact>
     Public Sub CommandLineChangesChannelAndExits()
         Using server As New Listener(8765)
@@ -47,6 +71,60 @@ Public Class ProgramTests
                 Assert.True(program.WaitForExit(30000))
             End Using
             Assert.Empty(server.Lines)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TestButtonSendsChannelBoxKeys()
+        Using server As New Listener(8765)
+            Using program = OpenWindow(NewHome())
+                Try
+                    ' From the server box, back to the Channel box, replace its value, then Test.
+                    Tool("xdotool", "key shift+Tab shift+Tab Delete Delete Delete Delete")
+                    Tool("xdotool", "type 37")
+                    Tool("xdotool", "key Tab space")
+                    WaitForLines(server, 2)
+                Finally
+                    program.Kill()
+                End Try
+            End Using
+            Assert.Equal({"SEND_ONCE MySetTopBox 3 6", "SEND_ONCE MySetTopBox 7 6"}, server.Lines)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub YesOnCloseSavesForTheNextRun()
+        Dim home = NewHome()
+        Using program = OpenWindow(home)
+            Tool("xdotool", "key Tab Tab")
+            Tool("xdotool", "type SavedBox")
+            CloseAndAnswer("Return")
+            Assert.True(program.WaitForExit(30000))
+        End Using
+        Using server As New Listener(8765)
+            Using program = Run(home, "5")
+                Assert.True(program.WaitForExit(30000))
+            End Using
+            Assert.Equal({"SEND_ONCE SavedBox 5 6"}, server.Lines)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub CancelOnCloseKeepsWindowAndNoClosesWithoutSaving()
+        Dim home = NewHome()
+        Using program = OpenWindow(home)
+            Tool("xdotool", "key Tab Tab")
+            Tool("xdotool", "type SavedBox")
+            CloseAndAnswer("Escape")
+            Assert.False(program.WaitForExit(3000))
+            CloseAndAnswer("Tab space")
+            Assert.True(program.WaitForExit(30000))
+        End Using
+        Using server As New Listener(8765)
+            Using program = Run(home, "5")
+                Assert.True(program.WaitForExit(30000))
+            End Using
+            Assert.Equal({"SEND_ONCE MySetTopBox 5 6"}, server.Lines)
         End Using
     End Sub
 End Class
