@@ -92,39 +92,36 @@ Public Class ProgramTests
         End Using
     End Sub
 
-    <Fact>
-    Public Sub YesOnCloseSavesForTheNextRun()
+    ' Changes the Remote Name in a new window, closes it answering the save box with each of the
+    ' keys in turn (the window must stay open until the last), and returns the line that the next
+    ' command-line run with the same HOME sends for channel 5.
+    Private Shared Function NextRunAfterClosing(ParamArray answers As String()) As String
         Dim home = NewHome()
         Using program = OpenWindow(home)
             Tool("xdotool", "key Tab Tab")
             Tool("xdotool", "type SavedBox")
-            CloseAndAnswer("Return")
+            For Each keys In answers.Take(answers.Length - 1)
+                CloseAndAnswer(keys)
+                Assert.False(program.WaitForExit(3000))
+            Next
+            CloseAndAnswer(answers.Last())
             Assert.True(program.WaitForExit(30000))
         End Using
         Using server As New Listener(8765)
             Using program = Run(home, "5")
                 Assert.True(program.WaitForExit(30000))
             End Using
-            Assert.Equal({"SEND_ONCE SavedBox 5 6"}, server.Lines)
+            Return server.Lines.Single()
         End Using
+    End Function
+
+    <Fact>
+    Public Sub YesOnCloseSavesForTheNextRun()
+        Assert.Equal("SEND_ONCE SavedBox 5 6", NextRunAfterClosing("Return"))
     End Sub
 
     <Fact>
     Public Sub CancelOnCloseKeepsWindowAndNoClosesWithoutSaving()
-        Dim home = NewHome()
-        Using program = OpenWindow(home)
-            Tool("xdotool", "key Tab Tab")
-            Tool("xdotool", "type SavedBox")
-            CloseAndAnswer("Escape")
-            Assert.False(program.WaitForExit(3000))
-            CloseAndAnswer("Tab space")
-            Assert.True(program.WaitForExit(30000))
-        End Using
-        Using server As New Listener(8765)
-            Using program = Run(home, "5")
-                Assert.True(program.WaitForExit(30000))
-            End Using
-            Assert.Equal({"SEND_ONCE MySetTopBox 5 6"}, server.Lines)
-        End Using
+        Assert.Equal("SEND_ONCE MySetTopBox 5 6", NextRunAfterClosing("Escape", "Tab space"))
     End Sub
 End Class
