@@ -4,8 +4,8 @@ Imports Xunit
 
 ''' <summary>
 ''' The built channel.exe run as a user starts it, with HOME set to a new empty folder so that the
-''' default settings apply, against a listener on the default server 127.0.0.1:8765. The window is driven with xdotool and
-''' closed with wmctrl, under the tests' display and window manager.
+''' default settings apply, against a listener on the default server 127.0.0.1:8765. The window
+''' is driven with xdotool and closed with wmctrl, under the tests' display and window manager.
 ''' </summary>
 Public Class ProgramTests
 
