@@ -82,6 +82,7 @@ Public Class frmMain
         RetryAfterFailure = My.Settings.RetryAfterFailure
         FailureTimeout = My.Settings.FailureTimeout
 
+        Dim OldPriority As ProcessPriorityClass = MyProcess.PriorityClass
         Try
             rtxtOutput.Text = ""
             ' The channel control limits this to 0 to 9999.
@@ -95,6 +96,9 @@ Public Class frmMain
             End If
         Catch ex As Exception
             MsgBox(ex.Message.ToString)
+        Finally
+            ' The window stays open, so the priority goes back to what it was.
+            MyProcess.PriorityClass = OldPriority
         End Try
     End Sub
 End Class

@@ -84,6 +84,9 @@ Public Class ProgramTests
                     Tool("xdotool", "type 37")
                     Tool("xdotool", "key Tab space")
                     WaitForLines(server, 2)
+                    ' Once the change is done, the open window is back at its normal priority.
+                    Thread.Sleep(2000)
+                    Assert.Equal(ProcessPriorityClass.Normal, program.PriorityClass)
                 Finally
                     program.Kill()
                 End Try
