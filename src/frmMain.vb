@@ -11,10 +11,10 @@ Public Class frmMain
             Dim response As MsgBoxResult
             response = MsgBox("Save Before Closing", MsgBoxStyle.YesNoCancel, Me.Text)
             Select Case response
-                ' 6 and 2 are the Yes and Cancel values of MsgBoxResult; No closes without saving.
-                Case 6 'yes
+                ' No closes without saving.
+                Case MsgBoxResult.Yes
                     My.Settings.Save()
-                Case 2 'cancel
+                Case MsgBoxResult.Cancel
                     e.Cancel = True
             End Select
         End If
