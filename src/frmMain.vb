@@ -95,7 +95,7 @@ Public Class frmMain
                 WinLIRC.ChangeChannelNew(intChannel)
             End If
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         Finally
             ' The window stays open, so the priority goes back to what it was.
             MyProcess.PriorityClass = OldPriority

@@ -59,7 +59,7 @@ Module WinLIRC
                 Loop
             End If
             For Each c In Ch
-                str = "SEND_ONCE " & strRemote & " " & CStr(c) & " " & intRepeat.ToString
+                str = "SEND_ONCE " & strRemote & " " & c & " " & intRepeat.ToString
                 doChangeChannel(str, sStrm, strResponse)
                 Thread.Sleep(intWaitTime)
             Next
@@ -71,7 +71,7 @@ Module WinLIRC
             End If
 
         Catch e As Exception
-            Write("Error:  A serious error has occurred: " + e.Message.ToString)
+            Write("Error:  A serious error has occurred: " + e.Message)
             status = False
 
         Finally
@@ -93,20 +93,17 @@ Module WinLIRC
     End Function
 
     Private Function WriteToStream(ByRef nwstream As NetworkStream, ByVal strLine As String) As Boolean
-        Dim status As Boolean
         Dim responseData As String = strLine & ControlChars.CrLf
-        Dim sendBytes As [Byte]() = Encoding.ASCII.GetBytes(responseData.ToCharArray)
+        Dim sendBytes As [Byte]() = Encoding.ASCII.GetBytes(responseData)
 
         Try
             nwstream.WriteTimeout = Timeout
             nwstream.Write(sendBytes, 0, sendBytes.Length)
         Catch e As Exception
-            Write("Could not write to stream:" & e.Message.ToString)
-            status = False
-            Exit Function
+            Write("Could not write to stream:" & e.Message)
+            Return False
         End Try
-        status = True
-        Return status
+        Return True
     End Function
 
     Private Function ReadFromStream(ByRef nwstream As NetworkStream, ByRef strMessage As String) As Boolean
@@ -125,7 +122,7 @@ Module WinLIRC
 
             ' True only if the first byte received is at least 3. When nothing is read, bytes(0)
             ' stays 0, so the result is False.
-            Return (CInt(bytes(0)) >= 3)
+            Return bytes(0) >= 3
         End If
         Return False
     End Function
